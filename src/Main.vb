@@ -22,6 +22,9 @@ Public Class Main
         'Close application when license not accepted
         If Not My.Settings.bLicenseAccepted Then
             Application.Exit()
+            ' Exit closes only the forms that have been active, which this one has not been yet, so
+            ' it is closed as soon as it is shown. The same holds for the firmware check below.
+            BeginInvoke(New MethodInvoker(AddressOf Close))
         End If
 
         'Set default setting from application settings
@@ -86,6 +89,7 @@ Public Class Main
                        "Please see details in manual or download appropriate version from: www.prinovio.example.", vbCritical + vbOKOnly, "Error")
             End If
             Application.Exit()
+            BeginInvoke(New MethodInvoker(AddressOf Close))
         End If
 
         'Hide advanced functions that should not be modified by end user
