@@ -115,7 +115,10 @@ Module MainModule
             If bComFast = False Then iWriteReadWait = iComExTimeOut             ' bei Lesen des LS-ROMs längere Timeout
             COMX.ReadTimeout = CType(iComReadTimeOut, Int32)
             ' Discards bytes still waiting in the input buffer so the echo starts at bComRL(0).
-            bString = COMX.ReadExisting                                         ' Eingangspuffer löschen
+            Try
+                bString = COMX.ReadExisting                                     ' Eingangspuffer löschen
+            Catch Ex As TimeoutException
+            End Try
             ' Only the first PLN bytes are sent, so PLN must be set before the call.
             COMX.Write(bComTX, 0, CType(bComTX(const_PLN_PACKET_POSITION), Int32))   ' Paket senden
             ' Gives the echo and the reply time to arrive in the port's buffer before reading. The
