@@ -74,8 +74,8 @@ Public Class AdminDLG
     bComTX(3) = 19
     bComTX(5) = TextBoxDebugLock.Text
     ' The counter is stored one lower than entered, unless it is already zero.
-    If Convert.ToByte(TextBoxFlightCounter.Text) > 0 Then
-      TextBoxFlightCounter.Text = Convert.ToByte(TextBoxFlightCounter.Text) - 1
+    If Convert.ToUInt16(TextBoxFlightCounter.Text) > 0 Then
+      TextBoxFlightCounter.Text = Convert.ToUInt16(TextBoxFlightCounter.Text) - 1
     End If
     ' High and low byte of the counter. 300 becomes 1 and 44.
     bComTX(6) = Math.Floor(CDbl(TextBoxFlightCounter.Text) / 256)

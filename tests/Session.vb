@@ -8,7 +8,7 @@ Friend NotInheritable Class Session
     Implements IDisposable
 
     Public Const Port As String = "/dev/ttyUSB7"
-    Private Shared ReadOnly Timeout As TimeSpan = TimeSpan.FromSeconds(90)
+    Private Shared ReadOnly Timeout As TimeSpan = TimeSpan.FromSeconds(30)
     Private ReadOnly stub As Diagnostics.Process
     Private ReadOnly uiThread As Threading.Thread
     Private ReadOnly started As New Threading.ManualResetEventSlim
@@ -59,6 +59,12 @@ Friend NotInheritable Class Session
         Return marshal.BeginInvoke(New Action(Sub() control().PerformClick()))
     End Function
 
+    ''' <summary>Raises the click of a button that the program keeps hidden, where PerformClick does nothing.</summary>
+    Public Function ClickHidden(button As Func(Of Button)) As IAsyncResult
+        Dim onClick = GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return marshal.BeginInvoke(New Action(Sub() onClick.Invoke(button(), {EventArgs.Empty})))
+    End Function
+
     ''' <summary>Waits for a click to finish; a message box that opens meanwhile fails the test.</summary>
     Public Sub Finish(click As IAsyncResult)
         Dim deadline = DateTime.Now + Timeout
@@ -68,6 +74,7 @@ Friend NotInheritable Class Session
             Assert.True(DateTime.Now < deadline, "The click did not finish")
             Threading.Thread.Sleep(50)
         Loop
+        marshal.EndInvoke(click)
     End Sub
 
     ''' <summary>Waits until a form of the program, such as a dialog that it opens, is visible.</summary>
