@@ -161,7 +161,11 @@ Public Class Main
 
         'Mark link as visited and open link
         LinkLabelMI.LinkVisited = True
-        Call System.Diagnostics.Process.Start("http://www.prinovio.example")
+        Try
+            Call System.Diagnostics.Process.Start("http://www.prinovio.example")
+        Catch Ex As System.ComponentModel.Win32Exception
+            Call System.Diagnostics.Process.Start("xdg-open", "http://www.prinovio.example")
+        End Try
 
     End Sub
 

@@ -72,4 +72,36 @@ Public Class StartTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub HomepageLinkGoesToTheDesktopOpenerAndTheProgramKeepsRunning()
+        ' A stand-in for xdg-open, put first on PATH, records the address that it is given.
+        Dim bin = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
+        Dim opener = IO.Path.Combine(bin, "xdg-open")
+        Dim opened = IO.Path.Combine(bin, "opened")
+        IO.File.WriteAllText(opener, "#!/bin/sh" & vbLf & "echo ""$@"" > """ & opened & ".part"" && mv """ & opened & ".part"" """ & opened & """" & vbLf)
+        Diagnostics.Process.Start("chmod", "+x """ & opener & """").WaitForExit()
+        Dim path = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & path)
+        Try
+            Using run As New Session()
+                run.AcceptTerms()
+                run.CloseMessage()
+                Dim main = run.Await(Function() Program.Forms.Main)
+                Dim onLinkClicked = GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                run.UI(Sub() onLinkClicked.Invoke(main.LinkLabelMI, {New LinkLabelLinkClickedEventArgs(main.LinkLabelMI.Links(0))}))
+                Dim deadline = DateTime.Now.AddSeconds(30)
+                Do Until IO.File.Exists(opened)
+                    Assert.True(DateTime.Now < deadline, "xdg-open was not called")
+                    Threading.Thread.Sleep(50)
+                Loop
+                Assert.Equal("http://www.prinovio.example", IO.File.ReadAllText(opened).Trim())
+                Assert.True(run.UI(Function() main.LinkLabelMI.LinkVisited))
+                Assert.True(run.UI(Function() main.Visible))
+            End Using
+        Finally
+            Environment.SetEnvironmentVariable("PATH", path)
+            IO.Directory.Delete(bin, True)
+        End Try
+    End Sub
+
 End Class
