@@ -41,6 +41,8 @@ Friend NotInheritable Class Session
                 Program.Application.Run(New String() {})
             End Sub)
         uiThread.SetApartmentState(Threading.ApartmentState.STA)
+        ' A program that a failed test leaves open must not keep the test runner from ending.
+        uiThread.IsBackground = True
         uiThread.Start()
         Assert.True(started.Wait(Timeout))
     End Sub
@@ -88,11 +90,15 @@ Friend NotInheritable Class Session
         Return If(box Is Nothing, Nothing, MessageText(box))
     End Function
 
-    ''' <summary>Waits for the next message box, closes it and returns its text.</summary>
+    ''' <summary>
+    ''' Waits for the next message box, closes it and returns its text. It returns once the box's
+    ''' modal loop has ended, so the code after the MsgBox call has run before the test goes on.
+    ''' </summary>
     Public Function CloseMessage() As String
         Dim box = Poll(Function() OpenMessageBox())
         Dim text = MessageText(box)
         UI(Sub() box.Close())
+        Poll(Function() If(box.Modal, Nothing, box))
         Return text
     End Function
 
