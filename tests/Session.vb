@@ -39,6 +39,11 @@ Friend NotInheritable Class Session
                 If moduleArgs IsNot Nothing AndAlso savePort Then MySettings.Default.BSMcomPORT = Port
                 started.Set()
                 Program.Application.Run(New String() {})
+                ' A form left undisposed is finalized at the runner's exit, after GDI+ has shut down:
+                ' it relayouts its owner there, which throws, and Mono hangs instead of ending.
+                For Each form In Application.OpenForms.OfType(Of Form)().ToList()
+                    form.Dispose()
+                Next
             End Sub)
         uiThread.SetApartmentState(Threading.ApartmentState.STA)
         ' A program that a failed test leaves open must not keep the test runner from ending.
@@ -92,13 +97,18 @@ Friend NotInheritable Class Session
 
     ''' <summary>
     ''' Waits for the next message box, closes it and returns its text. It returns once the box's
-    ''' modal loop has ended, so the code after the MsgBox call has run before the test goes on.
+    ''' modal loop has ended, so the code after the MsgBox call runs before the test's next UI call.
+    ''' Modal is read from the test thread, since the program may end right after the box.
     ''' </summary>
     Public Function CloseMessage() As String
         Dim box = Poll(Function() OpenMessageBox())
         Dim text = MessageText(box)
         UI(Sub() box.Close())
-        Poll(Function() If(box.Modal, Nothing, box))
+        Dim deadline = DateTime.Now + Timeout
+        Do While box.Modal AndAlso uiThread.IsAlive
+            Assert.True(DateTime.Now < deadline, "The message box did not close")
+            Threading.Thread.Sleep(10)
+        Loop
         Return text
     End Function
 
