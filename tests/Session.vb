@@ -104,11 +104,7 @@ Friend NotInheritable Class Session
         Dim box = Poll(Function() OpenMessageBox())
         Dim text = MessageText(box)
         UI(Sub() box.Close())
-        Dim deadline = DateTime.Now + Timeout
-        Do While box.Modal AndAlso uiThread.IsAlive
-            Assert.True(DateTime.Now < deadline, "The message box did not close")
-            Threading.Thread.Sleep(10)
-        Loop
+        WaitUntil(Function() Not box.Modal OrElse Not uiThread.IsAlive, "The message box did not close")
         Return text
     End Function
 
@@ -123,14 +119,22 @@ Friend NotInheritable Class Session
         Assert.True(uiThread.Join(Timeout), "The program did not close")
     End Sub
 
-    Private Function Poll(Of T As Class)(find As Func(Of T)) As T
+    ''' <summary>Waits on the test thread until condition holds; failure is the message if it never does.</summary>
+    Public Sub WaitUntil(condition As Func(Of Boolean), failure As String)
         Dim deadline = DateTime.Now + Timeout
-        Do
-            Dim found = UI(find)
-            If found IsNot Nothing Then Return found
-            Assert.True(DateTime.Now < deadline, "Timed out waiting for " & GetType(T).Name)
+        Do Until condition()
+            Assert.True(DateTime.Now < deadline, failure)
             Threading.Thread.Sleep(50)
         Loop
+    End Sub
+
+    Private Function Poll(Of T As Class)(find As Func(Of T)) As T
+        Dim found As T = Nothing
+        WaitUntil(Function()
+                      found = UI(find)
+                      Return found IsNot Nothing
+                  End Function, "Timed out waiting for " & GetType(T).Name)
+        Return found
     End Function
 
     Private Shared Function OpenMessageBox() As Form

@@ -89,11 +89,7 @@ Public Class StartTests
                 Dim main = run.Await(Function() Program.Forms.Main)
                 Dim onLinkClicked = GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 run.UI(Sub() onLinkClicked.Invoke(main.LinkLabelMI, {New LinkLabelLinkClickedEventArgs(main.LinkLabelMI.Links(0))}))
-                Dim deadline = DateTime.Now.AddSeconds(30)
-                Do Until IO.File.Exists(opened)
-                    Assert.True(DateTime.Now < deadline, "xdg-open was not called")
-                    Threading.Thread.Sleep(50)
-                Loop
+                run.WaitUntil(Function() IO.File.Exists(opened), "xdg-open was not called")
                 Assert.Equal("http://www.prinovio.example", IO.File.ReadAllText(opened).Trim())
                 Assert.True(run.UI(Function() main.LinkLabelMI.LinkVisited))
                 Assert.True(run.UI(Function() main.Visible))
