@@ -392,8 +392,9 @@ Module MainModule
 
     ''' <summary>
     ''' Checks the three voltages and then writes the 8 ROM bytes with 'R'. It verifies the write by
-    ''' reading them back with 'W'. The result is "True" or "False" as a string. A failed send, a
-    ''' wrong reply letter, a failed read-back or any byte mismatch gives "False".
+    ''' reading them back with 'W'. The result is "True" or "False" as a string. A voltage out of
+    ''' range, a failed send, a wrong reply letter, a failed read-back or any byte mismatch gives
+    ''' "False".
     ''' </summary>
     Public Function WriteApplicationDataLS() As String
         ' ARRAY COMTX CHECKER
@@ -488,7 +489,7 @@ Module MainModule
         End If
 
         ' RETURN BOOL
-        Return CType(bIGNORE, String)
+        Return CType(bResult And bIGNORE, String)
     End Function
 
     ''' <summary>

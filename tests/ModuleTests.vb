@@ -55,6 +55,7 @@ Public Class ModuleTests
             run.UI(Sub() main.TextBoxIdleCell.Text = "5.00")
             run.Click(Function() main.ButtonSave)
             Assert.Contains("Idle cell value must be between 0 V and 4.50 V!", run.CloseMessage())
+            Assert.StartsWith("Communication error!", run.CloseMessage())
             ' The module answers Load with what it holds: the first save, not the rejected one.
             run.Finish(run.Click(Function() main.ButtonLoad))
             Assert.Equal("3.30", run.UI(Function() main.TextBoxIdleCell.Text))
