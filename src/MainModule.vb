@@ -106,7 +106,9 @@ Module MainModule
         Dim bIGNTX As Boolean = True
 
         ' The port is opened on every call and released by Using. If the selected port can't be
-        ' opened, the exception leaves SendCOM.
+        ' opened, the exception leaves SendCOM with no reply length, so no earlier reply is taken
+        ' for this one.
+        bComRX(const_PLN_PACKET_POSITION) = 0
         Dim COMX As IO.Ports.SerialPort = My.Computer.Ports.OpenSerialPort(CType(Main.ComboBoxPort.SelectedItem, String), iComBaudRate, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
         Using COMX
             ' CHK is always sent as zero. The echo is compared with bComTX, so this must be set
