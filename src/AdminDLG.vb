@@ -64,6 +64,7 @@ Public Class AdminDLG
     Dim bResult As Boolean
     Dim bChanged As Boolean
     Dim iLoop As Integer
+    Dim sFlightCounter As String
     '
     bChanged = True
     bResult = True
@@ -73,7 +74,9 @@ Public Class AdminDLG
     bComTX(2) = Asc("L")
     bComTX(3) = 19
     bComTX(5) = TextBoxDebugLock.Text
-    ' The counter is stored one lower than entered, unless it is already zero.
+    ' The counter is stored one lower than entered, unless it is already zero. The entered value
+    ' comes back if the module rejects the save, so a retry does not lower it again.
+    sFlightCounter = TextBoxFlightCounter.Text
     If Convert.ToUInt16(TextBoxFlightCounter.Text) > 0 Then
       TextBoxFlightCounter.Text = Convert.ToUInt16(TextBoxFlightCounter.Text) - 1
     End If
@@ -110,6 +113,7 @@ Public Class AdminDLG
     bComFast = True
     '
     If bComRX(2) <> Asc("l") Then
+      TextBoxFlightCounter.Text = sFlightCounter
       MsgBox("Save and lock error." & vbNewLine & vbNewLine & "Module did not respond to load request of system setup data because it is maybe locked.", MsgBoxStyle.Critical, "Error")
     Else
       ' load system data
@@ -210,10 +214,6 @@ Public Class AdminDLG
     Else
       LabelChannelValue7.Text = "[not connected]"
     End If
-    '
-    If bResult = False Then
-      CommunicationErrorMSG()
-    End If
 
     ClearTX()
     bComTX(0) = Main.NumericUpDownAddressLS.Value
@@ -227,6 +227,10 @@ Public Class AdminDLG
     Catch
       bResult = False
     End Try
+    '
+    If bResult = False Then
+      CommunicationErrorMSG()
+    End If
     '
     For iLoop = 0 To 5 Step 1
       ' Tap i must read 3.69 * (i + 1) V within 0.03 V. Tap 2, for example, must read 11.04 to
