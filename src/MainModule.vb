@@ -406,7 +406,8 @@ Module MainModule
         Dim bIGNORE As Boolean = True
 
         '1 CHECKING INPUT
-        If ((Main.TextBoxIdleCell.Text / 0.03) < 0) Or ((Main.TextBoxIdleCell.Text / 0.03) > 150) Then
+        ' Text that is no number, such as an empty box, gets the same message as a value out of range.
+        If Not IsNumeric(Main.TextBoxIdleCell.Text) OrElse (((Main.TextBoxIdleCell.Text / 0.03) < 0) Or ((Main.TextBoxIdleCell.Text / 0.03) > 150)) Then
             If My.Settings.iLanguage = 2 Then
                 MsgBox("LS-Einstellungsfehler:" + vbNewLine + vbNewLine + "Leerlaufspannungsschwelle muss zwischen 0 V und 4,50 V liegen!", MsgBoxStyle.Critical, "Fehler")
             Else
@@ -415,7 +416,7 @@ Module MainModule
             bResult = False
         End If
 
-        If ((Main.TextBoxLoadCell.Text / 0.03) < 0) Or ((Main.TextBoxLoadCell.Text / 0.03) > 150) Then
+        If Not IsNumeric(Main.TextBoxLoadCell.Text) OrElse (((Main.TextBoxLoadCell.Text / 0.03) < 0) Or ((Main.TextBoxLoadCell.Text / 0.03) > 150)) Then
             If My.Settings.iLanguage = 2 Then
                 MsgBox("LS-Einstellungsfehler:" + vbNewLine + vbNewLine + "Lastspannungsschwelle muss zwischen 0 V und 4,50 V liegen!", MsgBoxStyle.Critical, "Fehler")
             Else
@@ -426,7 +427,7 @@ Module MainModule
 
         ' 300 steps × 0.03 V = 9.00 V. That is more than one byte holds, so BEC is stored in two
         ' bytes.
-        If ((Main.TextBoxBEC.Text / 0.03) < 0) Or ((Main.TextBoxBEC.Text / 0.03) > 300) Then
+        If Not IsNumeric(Main.TextBoxBEC.Text) OrElse (((Main.TextBoxBEC.Text / 0.03) < 0) Or ((Main.TextBoxBEC.Text / 0.03) > 300)) Then
             If My.Settings.iLanguage = 2 Then
                 MsgBox("LS-Einstellungsfehler:" + vbNewLine + vbNewLine + "BEC-Spannungsschwelle muss zwischen 0 V und 9,00 V liegen!", MsgBoxStyle.Critical, "Fehler")
             Else

@@ -52,9 +52,13 @@ Public Class ModuleTests
                        main.NumericUpDownLocating.Value = 5
                    End Sub)
             run.Finish(run.Click(Function() main.ButtonSave))
-            run.UI(Sub() main.TextBoxIdleCell.Text = "5.00")
+            run.UI(Sub()
+                       main.TextBoxIdleCell.Text = "5.00"
+                       main.TextBoxBEC.Text = ""
+                   End Sub)
             run.Click(Function() main.ButtonSave)
             Assert.Contains("Idle cell value must be between 0 V and 4.50 V!", run.CloseMessage())
+            Assert.Contains("BEC value must be between 0 V and 9.00 V!", run.CloseMessage())
             Assert.StartsWith("Communication error!", run.CloseMessage())
             ' The module answers Load with what it holds: the first save, not the rejected one.
             run.Finish(run.Click(Function() main.ButtonLoad))
