@@ -1,7 +1,7 @@
 Public Class AdminDLG
 
 
-  Private Sub Main_HandleCreated(sender As Object, e As System.EventArgs) Handles Me.HandleCreated
+  Private Sub AdminDLG_HandleCreated(sender As Object, e As System.EventArgs) Handles Me.HandleCreated
     Dim bResult As Boolean
     bResult = True
     LabelChannelValue0.Text = "[not tested]"

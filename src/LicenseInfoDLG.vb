@@ -3,7 +3,7 @@ Public Class LicenseInfoDLG
     ''' <summary>
     ''' Runs again if the window handle is recreated, reapplying the stored language.
     ''' </summary>
-    Private Sub Main_HandleCreated(sender As Object, e As System.EventArgs) Handles Me.HandleCreated
+    Private Sub LicenseInfoDLG_HandleCreated(sender As Object, e As System.EventArgs) Handles Me.HandleCreated
 
 
         SetTermsConditionsLanguage()

@@ -1,7 +1,7 @@
 Public Class ScanDLG
 
 
-  Private Sub Main_HandleCreated(sender As Object, e As System.EventArgs) Handles Me.HandleCreated
+  Private Sub ScanDLG_HandleCreated(sender As Object, e As System.EventArgs) Handles Me.HandleCreated
     Dim sDescription As String
     Dim iAddress As Integer
     '
