@@ -31,10 +31,10 @@ Public Class AdminDLG
 
     bResult = True
     ClearTX()
-    bComTX(0) = Main.NumericUpDownAddressLS.Value
-    bComTX(1) = Main.NumericUpDownAddressPC.Value
-    bComTX(2) = Asc("G")
-    bComTX(3) = 5
+    bComTX(const_DMA_PACKET_POSITION) = Main.NumericUpDownAddressLS.Value
+    bComTX(const_SMA_PACKET_POSITION) = Main.NumericUpDownAddressPC.Value
+    bComTX(const_PIB_PACKET_POSITION) = Asc("G")
+    bComTX(const_PLN_PACKET_POSITION) = 5
     '
     Try
       SendCOM(2)
@@ -43,7 +43,7 @@ Public Class AdminDLG
     End Try
 
     ' The module acknowledges with the lowercase form of the command letter.
-    If bComRX(2) <> Asc("g") Then
+    If bComRX(const_PIB_PACKET_POSITION) <> Asc("g") Then
       MsgBox("Calibration error." & vbNewLine & vbNewLine & "Module did not respond to calibration request and is maybe locked.", MsgBoxStyle.Critical, "Error")
     End If
     '
@@ -60,7 +60,7 @@ Public Class AdminDLG
   End Sub
 
   Private Sub Save_Button_Click(sender As System.Object, e As System.EventArgs) Handles Save_Button.Click
-    Dim bValues(21) As Byte
+    Dim bValues(constPACKETMAXLEN) As Byte
     Dim bResult As Boolean
     Dim bChanged As Boolean
     Dim iLoop As Integer
@@ -69,11 +69,11 @@ Public Class AdminDLG
     bChanged = True
     bResult = True
     ClearTX()
-    bComTX(0) = Main.NumericUpDownAddressLS.Value
-    bComTX(1) = Main.NumericUpDownAddressPC.Value
-    bComTX(2) = Asc("L")
-    bComTX(3) = 19
-    bComTX(5) = TextBoxDebugLock.Text
+    bComTX(const_DMA_PACKET_POSITION) = Main.NumericUpDownAddressLS.Value
+    bComTX(const_SMA_PACKET_POSITION) = Main.NumericUpDownAddressPC.Value
+    bComTX(const_PIB_PACKET_POSITION) = Asc("L")
+    bComTX(const_PLN_PACKET_POSITION) = 19
+    bComTX(const_DTA_PACKET_POSITION + const_DEBUGLOCK_OFFSET) = TextBoxDebugLock.Text
     ' The counter is stored one lower than entered, unless it is already zero. The entered value
     ' comes back if the module rejects the save, so a retry does not lower it again.
     sFlightCounter = TextBoxFlightCounter.Text
@@ -81,27 +81,27 @@ Public Class AdminDLG
       TextBoxFlightCounter.Text = Convert.ToUInt16(TextBoxFlightCounter.Text) - 1
     End If
     ' High and low byte of the counter. 300 becomes 1 and 44.
-    bComTX(6) = Math.Floor(CDbl(TextBoxFlightCounter.Text) / 256)
-    bComTX(7) = CDbl(TextBoxFlightCounter.Text) - (Math.Floor(CDbl(TextBoxFlightCounter.Text) / 256) * 256)
+    bComTX(const_DTA_PACKET_POSITION + const_FLIGHTCOUNTER_OFFSET) = Math.Floor(CDbl(TextBoxFlightCounter.Text) / 256)
+    bComTX(const_DTA_PACKET_POSITION + const_FLIGHTCOUNTER_OFFSET + 1) = CDbl(TextBoxFlightCounter.Text) - (Math.Floor(CDbl(TextBoxFlightCounter.Text) / 256) * 256)
     ' The serial is read as eight hex digits, two per byte. "0A1B2C3D" gives 0A, 1B, 2C, 3D.
-    bComTX(8) = Val("&H" & Mid(TextBoxSerialNumber.Text, 1, 2))
-    bComTX(9) = Val("&H" & Mid(TextBoxSerialNumber.Text, 3, 2))
-    bComTX(10) = Val("&H" & Mid(TextBoxSerialNumber.Text, 5, 2))
-    bComTX(11) = Val("&H" & Mid(TextBoxSerialNumber.Text, 7, 2))
-    bComTX(12) = TextBoxCalibrationCoefficient0.Text
-    bComTX(13) = TextBoxCalibrationCoefficient1.Text
-    bComTX(14) = TextBoxCalibrationCoefficient2.Text
-    bComTX(15) = TextBoxCalibrationCoefficient3.Text
-    bComTX(16) = TextBoxCalibrationCoefficient4.Text
-    bComTX(17) = TextBoxCalibrationCoefficient5.Text
-    bComTX(18) = TextBoxCalibrationCoefficient6.Text
+    bComTX(const_DTA_PACKET_POSITION + const_SERIALNUMBER_OFFSET + 0) = Val("&H" & Mid(TextBoxSerialNumber.Text, 1, 2))
+    bComTX(const_DTA_PACKET_POSITION + const_SERIALNUMBER_OFFSET + 1) = Val("&H" & Mid(TextBoxSerialNumber.Text, 3, 2))
+    bComTX(const_DTA_PACKET_POSITION + const_SERIALNUMBER_OFFSET + 2) = Val("&H" & Mid(TextBoxSerialNumber.Text, 5, 2))
+    bComTX(const_DTA_PACKET_POSITION + const_SERIALNUMBER_OFFSET + 3) = Val("&H" & Mid(TextBoxSerialNumber.Text, 7, 2))
+    bComTX(const_DTA_PACKET_POSITION + const_CALIBRATIONCOEFFICIENTS_OFFSET + 0) = TextBoxCalibrationCoefficient0.Text
+    bComTX(const_DTA_PACKET_POSITION + const_CALIBRATIONCOEFFICIENTS_OFFSET + 1) = TextBoxCalibrationCoefficient1.Text
+    bComTX(const_DTA_PACKET_POSITION + const_CALIBRATIONCOEFFICIENTS_OFFSET + 2) = TextBoxCalibrationCoefficient2.Text
+    bComTX(const_DTA_PACKET_POSITION + const_CALIBRATIONCOEFFICIENTS_OFFSET + 3) = TextBoxCalibrationCoefficient3.Text
+    bComTX(const_DTA_PACKET_POSITION + const_CALIBRATIONCOEFFICIENTS_OFFSET + 4) = TextBoxCalibrationCoefficient4.Text
+    bComTX(const_DTA_PACKET_POSITION + const_CALIBRATIONCOEFFICIENTS_OFFSET + 5) = TextBoxCalibrationCoefficient5.Text
+    bComTX(const_DTA_PACKET_POSITION + const_CALIBRATIONCOEFFICIENTS_OFFSET + 6) = TextBoxCalibrationCoefficient6.Text
     '
-    For iLoop = 0 To 21 Step 1
+    For iLoop = 0 To constPACKETMAXLEN Step 1
       bValues(iLoop) = bComTX(iLoop)
     Next
     ' The expected copy gets bit 0 of byte 5 set, so the read-back is only accepted if the module
     ' reports itself locked.
-    bValues(5) = bValues(5) Or CByte(1)
+    bValues(const_DTA_PACKET_POSITION + const_DEBUGLOCK_OFFSET) = bValues(const_DTA_PACKET_POSITION + const_DEBUGLOCK_OFFSET) Or CByte(1)
     '
     bComFast = False
     Try
@@ -112,7 +112,7 @@ Public Class AdminDLG
     ' The flag is restored even when the send fails, because the Try catches the error.
     bComFast = True
     '
-    If bComRX(2) <> Asc("l") Then
+    If bComRX(const_PIB_PACKET_POSITION) <> Asc("l") Then
       TextBoxFlightCounter.Text = sFlightCounter
       MsgBox("Save and lock error." & vbNewLine & vbNewLine & "Module did not respond to load request of system setup data because it is maybe locked.", MsgBoxStyle.Critical, "Error")
     Else
@@ -122,7 +122,7 @@ Public Class AdminDLG
       End If
       ' Only bytes 5 to 21 are compared, and only after the reload; bytes 0 to 4 hold addresses,
       ' command and length.
-      For iLoop = 5 To 21 Step 1
+      For iLoop = const_DTA_PACKET_POSITION To constPACKETMAXLEN Step 1
         If bValues(iLoop) <> bComRX(iLoop) Then
           bChanged = False
         End If
@@ -149,11 +149,11 @@ Public Class AdminDLG
     iLoop = 0
     For iLoop = 0 To 7 Step 1
       ClearTX()
-      bComTX(0) = Main.NumericUpDownAddressLS.Value
-      bComTX(1) = Main.NumericUpDownAddressPC.Value
-      bComTX(2) = Asc("I")
-      bComTX(3) = 6
-      bComTX(5) = iLoop
+      bComTX(const_DMA_PACKET_POSITION) = Main.NumericUpDownAddressLS.Value
+      bComTX(const_SMA_PACKET_POSITION) = Main.NumericUpDownAddressPC.Value
+      bComTX(const_PIB_PACKET_POSITION) = Asc("I")
+      bComTX(const_PLN_PACKET_POSITION) = 6
+      bComTX(const_DTA_PACKET_POSITION) = iLoop
       '
       Try
         SendCOM(2)
@@ -162,12 +162,12 @@ Public Class AdminDLG
       End Try
       ' A reply whose length byte is not 7 leaves the value at 0, which later shows as not
       ' connected.
-      If bComRX(3) <> 7 Then
+      If bComRX(const_PLN_PACKET_POSITION) <> 7 Then
         bResult = False
       Else
         ' The reply carries a 16-bit big-endian count in 0.03 V steps. Bytes 1 and 44 give 300 *
         ' 0.03 = 9.00 V.
-        dCalibration(iLoop) = 0.03 * ((256 * bComRX(5)) + bComRX(6))
+        dCalibration(iLoop) = 0.03 * ((256 * bComRX(const_DTA_PACKET_POSITION)) + bComRX(const_DTA_PACKET_POSITION + 1))
       End If
     Next
 
@@ -216,11 +216,11 @@ Public Class AdminDLG
     End If
 
     ClearTX()
-    bComTX(0) = Main.NumericUpDownAddressLS.Value
-    bComTX(1) = Main.NumericUpDownAddressPC.Value
-    bComTX(2) = Asc("O")
-    bComTX(3) = 6
-    bComTX(5) = 16
+    bComTX(const_DMA_PACKET_POSITION) = Main.NumericUpDownAddressLS.Value
+    bComTX(const_SMA_PACKET_POSITION) = Main.NumericUpDownAddressPC.Value
+    bComTX(const_PIB_PACKET_POSITION) = Asc("O")
+    bComTX(const_PLN_PACKET_POSITION) = 6
+    bComTX(const_DTA_PACKET_POSITION) = 16
     '
     Try
       SendCOM(2)

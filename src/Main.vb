@@ -41,7 +41,7 @@ Public Class Main
         ComboBoxPort.SelectedItem = My.Settings.BSMcomPORT
 
         'Set version information
-        LabelMIpcVersion.Text = "PrinoVio PC " & 2 & "." & 3 & "." & 1
+        LabelMIpcVersion.Text = cApplicationName & " " & iMajorRelease & "." & iMinorRelease & "." & iBuildRelease
 
         'Read module information from LS to verify that operation is possible
         If LoadSystemDataLS() = False Then
@@ -75,7 +75,7 @@ Public Class Main
             End If
 
         'Also test if the LS has the expected firmware version. Otherwise, errors may occur.
-        ElseIf "3.2" <> LabelMIfirmware.Text Then
+        ElseIf cFirmwareVersionSupported <> LabelMIfirmware.Text Then
             'Firmware version may not be supported
             If My.Settings.iLanguage = 2 Then
                 MsgBox("PrinoVio PC: Fehler gefunden." & vbCrLf & vbCrLf &
