@@ -2,8 +2,6 @@ Public Class AdminDLG
 
 
   Private Sub AdminDLG_HandleCreated(sender As Object, e As System.EventArgs) Handles Me.HandleCreated
-    Dim bResult As Boolean
-    bResult = True
     LabelChannelValue0.Text = "[not tested]"
     LabelChannelValue1.Text = "[not tested]"
     LabelChannelValue2.Text = "[not tested]"
@@ -13,8 +11,7 @@ Public Class AdminDLG
     LabelChannelValue6.Text = "[not tested]"
     LabelChannelValue7.Text = "[not tested]"
     '
-    bResult = LoadAllSystemDataLS()
-    If bResult = False Then
+    If LoadAllSystemDataLS() = False Then
       CommunicationErrorMSG()
     End If
 
@@ -146,7 +143,6 @@ Public Class AdminDLG
     '
     bResult = True
     bResultWaveform = True
-    iLoop = 0
     For iLoop = 0 To 7 Step 1
       ClearTX()
       bComTX(const_DMA_PACKET_POSITION) = Main.NumericUpDownAddressLS.Value

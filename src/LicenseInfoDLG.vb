@@ -27,15 +27,15 @@ Public Class LicenseInfoDLG
 
     Private Sub ButtonEnglishVersion_Click(sender As Object, e As System.EventArgs) Handles ButtonEnglishVersion.Click
 
-        ' Stored as a string code in the user settings: "1" selects English, "2" German.
-        My.Settings.iLanguage = CStr(1)
+        ' Stored in the user settings: 1 selects English, 2 German.
+        My.Settings.iLanguage = 1
 
         SetTermsConditionsLanguage()
     End Sub
 
     Private Sub ButtonGermanVersion_Click(sender As Object, e As System.EventArgs) Handles ButtonGermanVersion.Click
 
-        My.Settings.iLanguage = CStr(2)
+        My.Settings.iLanguage = 2
 
         SetTermsConditionsLanguage()
     End Sub

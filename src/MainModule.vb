@@ -93,16 +93,14 @@ Module MainModule
     ''' and the write check compare positions beyond PLN. Always returns True.
     ''' </summary>
     Public Function ClearTX() As Boolean
-        Dim bResult As Boolean = True
         For iClearTX = 0 To constPACKETMAXLEN
             bComTX(iClearTX) = 0
         Next
-        Return bResult
+        Return True
     End Function
     Public Function SendCOM(ByVal bPRI As Byte) As Boolean
         Dim iWriteReadWait As Int32 = iComTimeOut       ' Zeit zwischen Senden und Lesen
         Dim bTimeOutReturn As Boolean = True
-        Dim bString As String
         Dim bIGNTX As Boolean = True
 
         ' The port is opened on every call and released by Using. If the selected port can't be
@@ -115,14 +113,14 @@ Module MainModule
             ' before Write.
             bComTX(const_CHK_PACKET_POSITION) = 0       ' CHK PIB auf Null
             If bComFast = False Then iWriteReadWait = iComExTimeOut             ' bei Lesen des LS-ROMs längere Timeout
-            COMX.ReadTimeout = CType(iComReadTimeOut, Int32)
+            COMX.ReadTimeout = iComReadTimeOut
             ' Discards bytes still waiting in the input buffer so the echo starts at bComRL(0).
             Try
-                bString = COMX.ReadExisting                                     ' Eingangspuffer löschen
+                COMX.ReadExisting()                                             ' Eingangspuffer löschen
             Catch Ex As TimeoutException
             End Try
             ' Only the first PLN bytes are sent, so PLN must be set before the call.
-            COMX.Write(bComTX, 0, CType(bComTX(const_PLN_PACKET_POSITION), Int32))   ' Paket senden
+            COMX.Write(bComTX, 0, bComTX(const_PLN_PACKET_POSITION))   ' Paket senden
             ' Gives the echo and the reply time to arrive in the port's buffer before reading. The
             ' wait is 35 ms normally and 99 ms while bComFast is False.
             Thread.Sleep(iWriteReadWait)                                        ' Warten
@@ -198,7 +196,7 @@ Module MainModule
                 MsgBox("Communication error!" & vbNewLine & vbNewLine & "Current serial port:" & vbTab & vbTab & Main.ComboBoxPort.SelectedItem & vbNewLine & "Destination module address:" & vbTab & Main.NumericUpDownAddressLS.Value & vbNewLine & "Source module address:" & vbTab & Main.NumericUpDownAddressPC.Value & vbNewLine + vbNewLine + "Communication failure on bus with given port and address settings!" + vbNewLine + "Data transfer not completed! Risk of module malfunction!" + vbNewLine + "Try scan bus to see available modules and start again.", MsgBoxStyle.Critical, "Error")
             End If
         End If
-        Return CType(True, String)
+        Return "True"
     End Function
 #End Region
 #Region "LS-functions"
@@ -293,7 +291,7 @@ Module MainModule
         If bComRX(const_PLN_PACKET_POSITION) <> 7 Then
             bResult = False           ' LS-Antwort ohne Fehler
         Else
-            Main.LabelMIhardware.Text = CType(bComRX(const_DTA_PACKET_POSITION) & "." & bComRX(const_DTA_PACKET_POSITION + 1), String)
+            Main.LabelMIhardware.Text = bComRX(const_DTA_PACKET_POSITION) & "." & bComRX(const_DTA_PACKET_POSITION + 1)
         End If
 
         ' MI-FIRMWAREVERSION
@@ -312,7 +310,7 @@ Module MainModule
         If bComRX(const_PLN_PACKET_POSITION) <> 7 Then
             bResult = False           ' LS-Antwort ohne Fehler
         Else
-            Main.LabelMIfirmware.Text = CType(bComRX(const_DTA_PACKET_POSITION) & "." & bComRX(const_DTA_PACKET_POSITION + 1), String)
+            Main.LabelMIfirmware.Text = bComRX(const_DTA_PACKET_POSITION) & "." & bComRX(const_DTA_PACKET_POSITION + 1)
         End If
 
         ' MI-MODULDESCRIPTION
@@ -336,7 +334,7 @@ Module MainModule
             Main.LabelMIdescription.Text = ""
             Try
                 For bDesc = const_DTA_PACKET_POSITION To bComRX(const_PLN_PACKET_POSITION) - 1
-                    Main.LabelMIdescription.Text = Main.LabelMIdescription.Text + CStr(Chr(CType(bComRX(bDesc), Int32)))
+                    Main.LabelMIdescription.Text = Main.LabelMIdescription.Text + Chr(bComRX(bDesc))
                 Next
             Catch
             End Try
@@ -535,28 +533,28 @@ Module MainModule
 
         If ReadApplicationDataLS2comRX() = False Then bResult = False
 
-        Main.TextBoxIdleCell.Text = CType(Format(0.03 * bComRX(const_DTA_PACKET_POSITION + const_IDLECELLVALUE_OFFSET), "0.00"), String)
-        Main.TextBoxLoadCell.Text = CType(Format(0.03 * bComRX(const_DTA_PACKET_POSITION + const_LOADCELLVALUE_OFFSET), "0.00"), String)
+        Main.TextBoxIdleCell.Text = Format(0.03 * bComRX(const_DTA_PACKET_POSITION + const_IDLECELLVALUE_OFFSET), "0.00")
+        Main.TextBoxLoadCell.Text = Format(0.03 * bComRX(const_DTA_PACKET_POSITION + const_LOADCELLVALUE_OFFSET), "0.00")
         ' Inverse of the split done on write. Example: bytes 1 and 24 give 280 × 0.03, shown as
         ' "8.40". Format uses the current culture's decimal separator, the same culture used when
         ' the text is parsed on write.
-        Main.TextBoxBEC.Text = CType(Format(0.03 * ((bComRX(const_DTA_PACKET_POSITION + const_HBECVALUE_OFFSET) * 256) + _
-              bComRX(const_DTA_PACKET_POSITION + const_LBECVALUE_OFFSET)), "0.00"), String)
-        Main.NumericUpDownLocating.Value = CType(bComRX(const_DTA_PACKET_POSITION + const_LOCATINGDELAY_OFFSET), Int32)
+        Main.TextBoxBEC.Text = Format(0.03 * ((bComRX(const_DTA_PACKET_POSITION + const_HBECVALUE_OFFSET) * 256) + _
+              bComRX(const_DTA_PACKET_POSITION + const_LBECVALUE_OFFSET)), "0.00")
+        Main.NumericUpDownLocating.Value = bComRX(const_DTA_PACKET_POSITION + const_LOCATINGDELAY_OFFSET)
         ' NumericUpDown rejects a value outside its Minimum to Maximum with an exception. For the
         ' three addresses that is caught and counted as failure.
         Try
-            Main.NumericUpDownLSaddressSET.Value = CType(bComRX(const_DTA_PACKET_POSITION + const_MODULEADDRESS_OFFSET), Int32)
+            Main.NumericUpDownLSaddressSET.Value = bComRX(const_DTA_PACKET_POSITION + const_MODULEADDRESS_OFFSET)
         Catch
             bResult = False
         End Try
         Try
-            Main.NumericUpDownPCaddressSET.Value = CType(bComRX(const_DTA_PACKET_POSITION + const_TERMINALADDRESS_OFFSET), Int32)
+            Main.NumericUpDownPCaddressSET.Value = bComRX(const_DTA_PACKET_POSITION + const_TERMINALADDRESS_OFFSET)
         Catch
             bResult = False
         End Try
         Try
-            Main.NumericUpDownMASTERaddressSET.Value = CType(bComRX(const_DTA_PACKET_POSITION + const_MASTERADDRESS_OFFSET), Int32)
+            Main.NumericUpDownMASTERaddressSET.Value = bComRX(const_DTA_PACKET_POSITION + const_MASTERADDRESS_OFFSET)
         Catch
             bResult = False
         End Try
@@ -679,14 +677,13 @@ Module MainModule
             Main.LabelLVlostmodelExplanation.Text = "Alarm wenn Laufzeit über Grenzwert"
         End If
 
-        Return CType(True, Boolean)
+        Return True
     End Function
     ''' <summary>
     ''' Only values 1 and 2 are handled. Any other value leaves the dialog untouched. Always returns
     ''' True.
     ''' </summary>
     Public Function SetTermsConditionsLanguage() As Boolean
-        Dim bReturn As Boolean
         'ENGLISH
         If My.Settings.iLanguage = 1 Then
             LicenseInfoDLG.Text = "Agreement on Terms and Conditions"
@@ -751,8 +748,7 @@ Module MainModule
             LicenseInfoDLG.InfoRichTextBox.Text = LicenseInfoDLG.InfoRichTextBox.Text & vbNewLine
 
         End If
-        bReturn = True
-        Return bReturn
+        Return True
     End Function
 
 #End Region

@@ -28,7 +28,7 @@ Public Class ScanDLG
         sDescription = ""
         Try
           For bDesc = const_DTA_PACKET_POSITION To bComRX(const_PLN_PACKET_POSITION) - 1
-            sDescription = sDescription + CStr(Chr(CType(bComRX(bDesc), Int32)))
+            sDescription = sDescription + Chr(bComRX(bDesc))
           Next
         Catch
         End Try
