@@ -101,7 +101,7 @@ Module MainModule
     Public Function SendCOM(ByVal bPRI As Byte) As Boolean
         Dim iWriteReadWait As Int32 = iComTimeOut       ' Zeit zwischen Senden und Lesen
         Dim bTimeOutReturn As Boolean = True
-        Dim bIGNTX As Boolean = True
+        Dim bReceiving As Boolean = True
 
         ' The port is opened on every call and released by Using. If the selected port can't be
         ' opened, the exception leaves SendCOM with no reply length, so no earlier reply is taken
@@ -160,12 +160,12 @@ Module MainModule
             ' 8N1, a byte takes about 1.04 ms, so a 4 ms gap ends the packet. bComRX has slots 0
             ' to 21 only. A longer reply raises an index exception out of SendCOM, which is why
             ' callers wrap the call in Try.
-            Do While (bIGNTX = True)
+            Do While (bReceiving = True)
                 Try
                     bComRX(iComRX) = CType(COMX.ReadByte(), Byte)           ' Werte einlesen
                     iComRX += 1
                 Catch Ex As TimeoutException                               ' wenn nix predcheck in timeout
-                    bIGNTX = False
+                    bReceiving = False
                 End Try
             Loop
 
@@ -401,7 +401,7 @@ Module MainModule
         Dim bComTXcheck(constPACKETMAXLEN) As Byte
         ' RÜCKGABEWERT
         Dim bResult As Boolean = True
-        Dim bIGNORE As Boolean = True
+        Dim bWriteVerified As Boolean = True
 
         '1 CHECKING INPUT
         ' Text that is no number, such as an empty box, gets the same message as a value out of range.
@@ -462,35 +462,35 @@ Module MainModule
             bComTX(const_DTA_PACKET_POSITION + const_TERMINALADDRESS_OFFSET) = CType(Main.NumericUpDownPCaddressSET.Value, Byte)                         ' DATA009
             bComTX(const_DTA_PACKET_POSITION + const_MASTERADDRESS_OFFSET) = CType(Main.NumericUpDownMASTERaddressSET.Value, Byte)                       ' DATA010
             'Sendepaket sichern
-            For bCleaning = 0 To constPACKETMAXLEN                                          ' Checking Array füllen
-                bComTXcheck(bCleaning) = bComTX(bCleaning)
+            For bFilling = 0 To constPACKETMAXLEN                                           ' Checking Array füllen
+                bComTXcheck(bFilling) = bComTX(bFilling)
             Next
 
             ' COM TX SENDEN / SPEICHERN
             bComFast = False                        ' langsames Senden
             Try
-                If SendCOM(2) = False Then bIGNORE = False
+                If SendCOM(2) = False Then bWriteVerified = False
             Catch
-                bIGNORE = False
+                bWriteVerified = False
             End Try
             ' This sits after the Try, so it runs even when SendCOM threw. Every other exchange
             ' relies on the 35 ms wait.
             bComFast = True
 
             ' COM RX CHECKEN
-            If bComRX(const_PIB_PACKET_POSITION) <> 114 Then bIGNORE = False
+            If bComRX(const_PIB_PACKET_POSITION) <> 114 Then bWriteVerified = False
 
             ' READING CHECK
-            If ReadApplicationDataLS2comRX() = False Then bIGNORE = False
+            If ReadApplicationDataLS2comRX() = False Then bWriteVerified = False
 
             ' BY BYTE DATA CHECK
             For bChecking = const_DTA_PACKET_POSITION To constPACKETMAXLEN
-                If bComTXcheck(bChecking) <> bComRX(bChecking) Then bIGNORE = False
+                If bComTXcheck(bChecking) <> bComRX(bChecking) Then bWriteVerified = False
             Next
         End If
 
         ' RETURN BOOL
-        Return CType(bResult And bIGNORE, String)
+        Return CType(bResult And bWriteVerified, String)
     End Function
 
     ''' <summary>
